@@ -292,10 +292,14 @@ Public Class Form1
     Private Sub EnregistrerLaNoteEtNeCréerUneNouvelleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EnregistrerLaNoteEtNeCréerUneNouvelleToolStripMenuItem.Click
         If enreg = True Then
             RichTextBox1.SaveFile(filename)
+            RichTextBox1.Text = ""
+            enreg = False
+            filename = ""
         Else
             Using sv As New SaveFileDialog With {.Filter = "Fichier rtf|*.rtf"}
                 If sv.ShowDialog = Windows.Forms.DialogResult.OK Then
                     RichTextBox1.SaveFile(sv.FileName)
+                    RichTextBox1.Text = ""
                     enreg = False
                     filename = ""
                 End If
