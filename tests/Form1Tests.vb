@@ -28,11 +28,19 @@ Public Class Form1Tests
         Return IO.Path.Combine(dir, name & ".rtf")
     End Function
 
-    ' Saves the note with Enregistrer sous, which ties it to the file.
-    Private Function SaveAs(f As WelbeNix.Form1, name As String) As String
+    ' Clicks a saving menu entry and types the path into the dialog that it asks with.
+    Private Function Save(entry As ToolStripMenuItem, name As String) As String
         AnswerPath("Save", Path(name))
-        f.EnregistrerSousToolStripMenuItem.PerformClick()
+        entry.PerformClick()
         Return Path(name)
+    End Function
+
+    ' Ctrl+S asks for a path only while the note is tied to no file; the dialog is cancelled.
+    Private Function CtrlSAsksForAPath() As Boolean
+        Dim dialog = Answer("Cancel")
+        Press(f.RichTextBox1, Keys.Control Or Keys.S)
+        CtrlSAsksForAPath = Not dialog.Enabled
+        dialog.Dispose()
     End Function
 
     ' A second window that opened the file with Ctrl+O: its note equals its file.
@@ -125,7 +133,7 @@ Public Class Form1Tests
     <Fact>
     Sub OpenAnEmptyNoteLoadsTheFileWithNoPrompt()
         Note(f, "bonjour")
-        Dim g = Opened(SaveAs(f, "a"))
+        Dim g = Opened(Save(f.EnregistrerSousToolStripMenuItem, "a"))
         Assert.Equal("bonjour", g.RichTextBox1.Text.TrimEnd())
         g.Dispose()
     End Sub
@@ -133,9 +141,7 @@ Public Class Form1Tests
     <Fact>
     Sub SaveAsksForAPathOnceThenOverwritesThatFile()
         Note(f, "un")
-        AnswerPath("Save", Path("a"))
-        f.EnregistrerToolStripMenuItem.PerformClick()
-        Assert.Contains("un", IO.File.ReadAllText(Path("a")))
+        Assert.Contains("un", IO.File.ReadAllText(Save(f.EnregistrerToolStripMenuItem, "a")))
         Note(f, "deux")
         Dim dialog = Answer("Cancel")
         f.EnregistrerToolStripMenuItem.PerformClick()
@@ -147,7 +153,7 @@ Public Class Form1Tests
     <Fact>
     Sub SaveAsTiesTheNoteToTheNewFile()
         Note(f, "un")
-        Dim file = SaveAs(f, "a")
+        Dim file = Save(f.EnregistrerSousToolStripMenuItem, "a")
         Note(f, "deux")
         Press(f.RichTextBox1, Keys.Control Or Keys.S)
         Assert.Contains("deux", IO.File.ReadAllText(file))
@@ -156,15 +162,13 @@ Public Class Form1Tests
     <Fact>
     Sub NewNoteAfterOkEmptiesTheNoteAndClearsItsFile()
         Note(f, "un")
-        Dim file = SaveAs(f, "a")
+        Dim file = Save(f.EnregistrerSousToolStripMenuItem, "a")
         Note(f, "deux")
         Answer("OK")
         f.NouvelleNoteToolStripMenuItem1.PerformClick()
         Assert.Equal("", f.RichTextBox1.Text)
         Note(f, "trois")
-        Dim dialog = Answer("Cancel")
-        Press(f.RichTextBox1, Keys.Control Or Keys.S)
-        Assert.False(dialog.Enabled)
+        Assert.True(CtrlSAsksForAPath())
         Assert.Contains("un", IO.File.ReadAllText(file))
     End Sub
 
@@ -187,7 +191,7 @@ Public Class Form1Tests
     <Fact>
     Sub ANoteEqualToItsFileQuitsWithNoPrompt()
         Note(f, "un")
-        Dim g = Opened(SaveAs(f, "a"))
+        Dim g = Opened(Save(f.EnregistrerSousToolStripMenuItem, "a"))
         Dim prompt = Answer("No")
         Press(g.RichTextBox1, Keys.Control Or Keys.W)
         Assert.True(prompt.Enabled)
@@ -198,7 +202,7 @@ Public Class Form1Tests
     <Fact>
     Sub CancelAtTheNewNotePromptOfAChangedNoteKeepsItAndItsFile()
         Note(f, "un")
-        Dim g = Opened(SaveAs(f, "a"))
+        Dim g = Opened(Save(f.EnregistrerSousToolStripMenuItem, "a"))
         Note(g, "deux")
         Answer("Cancel")
         Press(g.RichTextBox1, Keys.Control Or Keys.N)
@@ -226,22 +230,18 @@ Public Class Form1Tests
     <Fact>
     Sub TraySaveAndQuitWritesTheFileAndCloses()
         Note(f, "un")
-        AnswerPath("Save", Path("a"))
-        f.EnregistrerLaNoteEtQuitterToolStripMenuItem.PerformClick()
-        Assert.Contains("un", IO.File.ReadAllText(Path("a")))
+        Assert.Contains("un", IO.File.ReadAllText(Save(f.EnregistrerLaNoteEtQuitterToolStripMenuItem, "a")))
         Assert.True(f.IsDisposed)
     End Sub
 
     <Fact>
     Sub TraySaveAndNewWritesTheFileAndStartsAnUntiedNote()
         Note(f, "un")
-        Dim file = SaveAs(f, "a")
+        Dim file = Save(f.EnregistrerSousToolStripMenuItem, "a")
         f.EnregistrerLaNoteEtNeCréerUneNouvelleToolStripMenuItem.PerformClick()
         Assert.Contains("un", IO.File.ReadAllText(file))
         Assert.Equal("", f.RichTextBox1.Text)
-        Dim dialog = Answer("Cancel")
-        Press(f.RichTextBox1, Keys.Control Or Keys.S)
-        Assert.False(dialog.Enabled)
+        Assert.True(CtrlSAsksForAPath())
     End Sub
 
     <Fact>

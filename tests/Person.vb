@@ -9,11 +9,9 @@ Module Person
         GetType(Control).GetMethod("OnClick", Hidden).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    Function Press(c As Control, keys As Keys) As Boolean
-        Dim e As New KeyEventArgs(keys)
-        GetType(Control).GetMethod("OnKeyDown", Hidden).Invoke(c, {e})
-        Return e.Handled
-    End Function
+    Sub Press(c As Control, keys As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Hidden).Invoke(c, {New KeyEventArgs(keys)})
+    End Sub
 
     Function TypeChar(c As Control, ch As Char) As Boolean
         Dim e As New KeyPressEventArgs(ch)
