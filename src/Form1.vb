@@ -74,32 +74,32 @@ Public Class Form1
         If RichTextBox1.SelectionLength > 0 Then
             ' A font built with one style replaces all of the selection's styles, so Bold drops
             ' any italic or underline. Button3 passes Regular to clear them all. Family and size
-            ' are kept.
-            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont.FontFamily, RichTextBox1.SelectionFont.Size, FontStyle.Bold)
+            ' are kept; a selection over several fonts has no SelectionFont and takes the editor's.
+            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold)
         End If
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         If RichTextBox1.SelectionLength > 0 Then
-            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont.FontFamily, RichTextBox1.SelectionFont.Size, FontStyle.Italic)
+            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Italic)
         End If
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         If RichTextBox1.SelectionLength > 0 Then
-            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont.FontFamily, RichTextBox1.SelectionFont.Size, FontStyle.Regular)
+            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Regular)
         End If
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         If RichTextBox1.SelectionLength > 0 Then
-            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont.FontFamily, RichTextBox1.SelectionFont.Size, FontStyle.Underline)
+            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Underline)
         End If
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         If RichTextBox1.SelectionLength > 0 Then
-            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont.FontFamily, RichTextBox1.SelectionFont.Size, FontStyle.Strikeout)
+            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Strikeout)
         End If
     End Sub
 
@@ -108,8 +108,9 @@ Public Class Form1
             Dim c = ComboBox1.SelectedItem
             ' The item is a string such as "14", and CType turns it into the point size 14.
             Dim taille As Integer = CType(c, Integer)
-            ' Only the size changes. The family and style of the selection are kept.
-            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont.FontFamily, taille, RichTextBox1.SelectionFont.Style)
+            ' Only the size changes. The family and style of the selection are kept, or the
+            ' editor's when the selection spans several fonts.
+            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, taille, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Style)
         End If
     End Sub
 
