@@ -233,6 +233,7 @@ Public Class Form1
         If RichTextBox1.TextLength = 0 Then
             RichTextBox1.Text = ""
             Me.Show()
+            NotifyIcon1.Visible = False
         Else
             Dim msgS As String
             If filename = "" Then
@@ -246,6 +247,7 @@ Public Class Form1
                     enreg = False
                     filename = ""
                     Me.Show()
+                    NotifyIcon1.Visible = False
                 End If
             Else
                 ' Same saved-copy comparison as in the Open handler: only a difference in plain
@@ -259,6 +261,7 @@ Public Class Form1
                         enreg = False
                         filename = ""
                         Me.Show()
+                        NotifyIcon1.Visible = False
                     End If
                 Else
                     RichTextBox1.Text = ""
@@ -267,6 +270,7 @@ Public Class Form1
                     enreg = False
                     filename = ""
                     Me.Show()
+                    NotifyIcon1.Visible = False
                 End If
             End If
         End If
