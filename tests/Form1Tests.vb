@@ -242,6 +242,10 @@ Public Class Form1Tests
         Assert.Contains("un", IO.File.ReadAllText(file))
         Assert.Equal("", f.RichTextBox1.Text)
         Assert.True(CtrlSAsksForAPath())
+        ' Untied, the entry asks for the path, then empties the note as well.
+        Note(f, "deux")
+        Assert.Contains("deux", IO.File.ReadAllText(Save(f.EnregistrerLaNoteEtNeCréerUneNouvelleToolStripMenuItem, "b")))
+        Assert.Equal("", f.RichTextBox1.Text)
     End Sub
 
     <Fact>
