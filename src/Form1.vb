@@ -75,31 +75,31 @@ Public Class Form1
             ' A font built with one style replaces all of the selection's styles, so Bold drops
             ' any italic or underline. Button3 passes Regular to clear them all. Family and size
             ' are kept; a selection over several fonts has no SelectionFont and takes the editor's.
-            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Bold)
+            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font), FontStyle.Bold)
         End If
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         If RichTextBox1.SelectionLength > 0 Then
-            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Italic)
+            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font), FontStyle.Italic)
         End If
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         If RichTextBox1.SelectionLength > 0 Then
-            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Regular)
+            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font), FontStyle.Regular)
         End If
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         If RichTextBox1.SelectionLength > 0 Then
-            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Underline)
+            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font), FontStyle.Underline)
         End If
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         If RichTextBox1.SelectionLength > 0 Then
-            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Size, FontStyle.Strikeout)
+            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font), FontStyle.Strikeout)
         End If
     End Sub
 
