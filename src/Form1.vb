@@ -129,13 +129,10 @@ Public Class Form1
                 End If
             End Using
         Else
-            Dim msgS As String
-
             If filename = "" Then
-                msgS = CStr(MsgBox("Voulez-vous ouvrir une nouvelle note sans enregistrer celle ouverte ?", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle)))
-                ' CStr on the MsgBoxResult gives its number as text, so "6" means Yes. Any other
-                ' answer, including closing the box, leaves the current note as it is.
-                If msgS = "6" Then
+                ' Any answer other than Yes, including closing the box, leaves the current note as
+                ' it is.
+                If MsgBox("Voulez-vous ouvrir une nouvelle note sans enregistrer celle ouverte ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
                     Using op As New OpenFileDialog With {.Filter = "Fichier rtf|*.rtf"}
                         op.Multiselect = False
                         If op.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -152,8 +149,7 @@ Public Class Form1
                 ' unsaved.
                 RichTextBox2.Rtf = IO.File.ReadAllText(filename)
                 If RichTextBox1.Text <> RichTextBox2.Text Then
-                    msgS = CStr(MsgBox("Voulez-vous ouvrir une nouvelle note sans enregistrer celle ouverte ?", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle)))
-                    If msgS = "6" Then
+                    If MsgBox("Voulez-vous ouvrir une nouvelle note sans enregistrer celle ouverte ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
                         Using op As New OpenFileDialog With {.Filter = "Fichier rtf|*.rtf"}
                             op.Multiselect = False
                             If op.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -235,11 +231,8 @@ Public Class Form1
             Me.Show()
             NotifyIcon1.Visible = False
         Else
-            Dim msgS As String
             If filename = "" Then
-                msgS = CStr(MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", CType(MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, MsgBoxStyle), "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?"))
-                ' The OkCancel prompts return "1" for OK, so that is the number matched here.
-                If msgS = "1" Then
+                If MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?") = MsgBoxResult.Ok Then
                     RichTextBox1.Text = ""
                     Me.Show()
                     ' Clearing the file link makes the next Save ask for a path instead of
@@ -254,8 +247,7 @@ Public Class Form1
                 ' text triggers the prompt.
                 RichTextBox2.Rtf = IO.File.ReadAllText(filename)
                 If RichTextBox1.Text <> RichTextBox2.Text Then
-                    msgS = CStr(MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", CType(MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, MsgBoxStyle), "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?"))
-                    If msgS = "1" Then
+                    If MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?") = MsgBoxResult.Ok Then
                         RichTextBox1.Text = ""
                         Me.Show()
                         enreg = False
@@ -358,11 +350,8 @@ Public Class Form1
                     End If
                 End Using
             Else
-                Dim msgS As String
-
                 If filename = "" Then
-                    msgS = CStr(MsgBox("Voulez-vous ouvrir une nouvelle note sans enregistrer celle ouverte ?", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle)))
-                    If msgS = "6" Then
+                    If MsgBox("Voulez-vous ouvrir une nouvelle note sans enregistrer celle ouverte ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
                         Using op As New OpenFileDialog With {.Filter = "Fichier rtf|*.rtf"}
                             op.Multiselect = False
                             If op.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -375,8 +364,7 @@ Public Class Form1
                 Else
                     RichTextBox2.Rtf = IO.File.ReadAllText(filename)
                     If RichTextBox1.Text <> RichTextBox2.Text Then
-                        msgS = CStr(MsgBox("Voulez-vous ouvrir une nouvelle note sans enregistrer celle ouverte ?", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle)))
-                        If msgS = "6" Then
+                        If MsgBox("Voulez-vous ouvrir une nouvelle note sans enregistrer celle ouverte ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
                             Using op As New OpenFileDialog With {.Filter = "Fichier rtf|*.rtf"}
                                 op.Multiselect = False
                                 If op.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -402,10 +390,8 @@ Public Class Form1
             If RichTextBox1.TextLength = 0 Then
                 RichTextBox1.Text = ""
             Else
-                Dim msgS As String
                 If filename = "" Then
-                    msgS = CStr(MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", CType(MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, MsgBoxStyle), "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?"))
-                    If msgS = "1" Then
+                    If MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?") = MsgBoxResult.Ok Then
                         RichTextBox1.Text = ""
                         Me.Show()
                         enreg = False
@@ -414,8 +400,7 @@ Public Class Form1
                 Else
                     RichTextBox2.Rtf = IO.File.ReadAllText(filename)
                     If RichTextBox1.Text <> RichTextBox2.Text Then
-                        msgS = CStr(MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", CType(MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, MsgBoxStyle), "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?"))
-                        If msgS = "1" Then
+                        If MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?") = MsgBoxResult.Ok Then
                             RichTextBox1.Text = ""
                             Me.Show()
                             enreg = False
@@ -434,17 +419,14 @@ Public Class Form1
                 ' An empty note closes without a prompt.
                 Me.Dispose()
             Else
-                Dim msgS As String
                 If filename = "" Then
-                    msgS = CStr(MsgBox("Voulez-vous quitter sans enregistrer les modifications apportées à la note ?", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle)))
-                    If msgS = "6" Then
+                    If MsgBox("Voulez-vous quitter sans enregistrer les modifications apportées à la note ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
                         Me.Dispose()
                     End If
                 Else
                     RichTextBox2.Rtf = IO.File.ReadAllText(filename)
                     If RichTextBox1.Text <> RichTextBox2.Text Then
-                        msgS = CStr(MsgBox("Voulez-vous quitter sans enregistrer les modifications apportées à la note ?", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle)))
-                        If msgS = "6" Then
+                        If MsgBox("Voulez-vous quitter sans enregistrer les modifications apportées à la note ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
                             Me.Dispose()
                         End If
                     Else
@@ -465,10 +447,8 @@ Public Class Form1
         If RichTextBox1.TextLength = 0 Then
             RichTextBox1.Text = ""
         Else
-            Dim msgS As String
             If filename = "" Then
-                msgS = CStr(MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", CType(MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, MsgBoxStyle), "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?"))
-                If msgS = "1" Then
+                If MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?") = MsgBoxResult.Ok Then
                     RichTextBox1.Text = ""
                     Me.Show()
                     enreg = False
@@ -477,8 +457,7 @@ Public Class Form1
             Else
                 RichTextBox2.Rtf = IO.File.ReadAllText(filename)
                 If RichTextBox1.Text <> RichTextBox2.Text Then
-                    msgS = CStr(MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", CType(MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, MsgBoxStyle), "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?"))
-                    If msgS = "1" Then
+                    If MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?") = MsgBoxResult.Ok Then
                         RichTextBox1.Text = ""
                         Me.Show()
                         enreg = False
@@ -505,17 +484,14 @@ Public Class Form1
         If RichTextBox1.TextLength = 0 Then
             Me.Dispose()
         Else
-            Dim msgS As String
             If filename = "" Then
-                msgS = CStr(MsgBox("Voulez-vous quitter sans enregistrer les modifications apportées à la note ?", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle)))
-                If msgS = "6" Then
+                If MsgBox("Voulez-vous quitter sans enregistrer les modifications apportées à la note ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
                     Me.Dispose()
                 End If
             Else
                 RichTextBox2.Rtf = IO.File.ReadAllText(filename)
                 If RichTextBox1.Text <> RichTextBox2.Text Then
-                    msgS = CStr(MsgBox("Voulez-vous quitter sans enregistrer les modifications apportées à la note ?", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle)))
-                    If msgS = "6" Then
+                    If MsgBox("Voulez-vous quitter sans enregistrer les modifications apportées à la note ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
                         Me.Dispose()
                     End If
                 Else
