@@ -105,9 +105,8 @@ Public Class Form1
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         If RichTextBox1.SelectionLength > 0 Then
-            Dim c = ComboBox1.SelectedItem
             ' The item is a string such as "14", and CType turns it into the point size 14.
-            Dim taille As Integer = CType(c, Integer)
+            Dim taille As Integer = CType(ComboBox1.SelectedItem, Integer)
             ' Only the size changes. The family and style of the selection are kept, or the
             ' editor's when the selection spans several fonts.
             RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, taille, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Style)
