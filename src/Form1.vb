@@ -233,7 +233,6 @@ Public Class Form1
             If filename = "" Then
                 If MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?") = MsgBoxResult.Ok Then
                     RichTextBox1.Text = ""
-                    Me.Show()
                     ' Clearing the file link makes the next Save ask for a path instead of
                     ' overwriting the previous file.
                     enreg = False
@@ -248,7 +247,6 @@ Public Class Form1
                 If RichTextBox1.Text <> RichTextBox2.Text Then
                     If MsgBox("Une note est déjà ouverte dans WelbeNix. Souhaitez-vous en créer une nouvelle sans l'enregistrer ?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Voulez-vous créer une nouvelle note sans enregistrer celle ouverte ?") = MsgBoxResult.Ok Then
                         RichTextBox1.Text = ""
-                        Me.Show()
                         enreg = False
                         filename = ""
                         Me.Show()
