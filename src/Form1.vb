@@ -558,8 +558,8 @@ Public Class Form1
     ''' written to My.Settings.mode as "clair" or "sombre", which is the value Form1_Load tests at
     ''' start-up.
     ''' </summary>
-    Public Sub mode(e As Integer)
-        If e = 0 Then
+    Public Sub mode(theme As Integer)
+        If theme = 0 Then
             BackColor = Control.DefaultBackColor
             CheckBox1.ForeColor = Color.Black
             Button1.ForeColor = Color.Black
@@ -577,7 +577,7 @@ Public Class Form1
             Label3.ForeColor = Color.Black
             CheckBox2.ForeColor = Color.Black
             My.Settings.mode = "clair"
-        ElseIf e = 1 Then
+        ElseIf theme = 1 Then
             ' The dark form and menu share 44,46,51. The editor is set slightly lighter, at
             ' 48,48,48.
             BackColor = Color.FromArgb(44, 46, 51)
