@@ -109,7 +109,8 @@ Public Class Form1
             Dim taille As Integer = CType(ComboBox1.SelectedItem, Integer)
             ' Only the size changes. The family and style of the selection are kept, or the
             ' editor's when the selection spans several fonts.
-            RichTextBox1.SelectionFont = New Font(If(RichTextBox1.SelectionFont, RichTextBox1.Font).FontFamily, taille, If(RichTextBox1.SelectionFont, RichTextBox1.Font).Style)
+            Dim police As Font = If(RichTextBox1.SelectionFont, RichTextBox1.Font)
+            RichTextBox1.SelectionFont = New Font(police.FontFamily, taille, police.Style)
         End If
     End Sub
 
